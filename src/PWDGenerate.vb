@@ -6,12 +6,13 @@ Public Class PWDGenerate
 
     Private Sub tsbOptions_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbOptions.Click
         ' Settings change only when the dialog returns OK; customDictionary also picks the
-        ' word-length limit used by Generate.
+        ' word-length limit used by Generate and the word list that loadDictionary reads.
         If (Options.ShowDialog = Windows.Forms.DialogResult.OK) Then
             customDictionary = Options.comboDictionary.SelectedItem
             PWDLength = Options.comboPWDLen.SelectedItem
             PWDNumberedFlag = Options.chbPWDNumbered.Checked
             PWDReOrderFlag = Options.chbPWDReOrder.Checked
+            loadDictionary()
             'sets settings as defined in option, dictionary to be used for password, length of password
         End If
 
@@ -158,6 +159,7 @@ Public Class PWDGenerate
                 Options.comboPWDLen.Items.Add(i)
             Next
             Options.comboPWDLen.SelectedItem = 8
+            Options.comboDictionary.SelectedItem = customDictionary
 
             loadDictionary()
             dictionaryLoadedFlag = True

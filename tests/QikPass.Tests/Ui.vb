@@ -1,41 +1,41 @@
-Imports System.Collections.Concurrent
 Imports System.Reflection
 Imports System.Runtime.ExceptionServices
 Imports System.Threading
+Imports QikPass.modCommon
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Runs every test on one STA thread, as the program runs all its forms on one: default form
-''' instances, such as the Options that PWDGenerate uses, belong to the thread that made them.
+''' Runs each test as in a newly started program: on a new STA thread, as default form instances
+''' such as the Options that PWDGenerate uses belong to the thread that made them, and with the
+''' shared settings that the generator reads at their starting values.
 ''' </summary>
 Module Ui
-    Private ReadOnly work As New BlockingCollection(Of Action)
-    Private ReadOnly worker As Thread = StartWorker()
-
-    Private Function StartWorker() As Thread
-        Dim t As New Thread(Sub()
-                                For Each job As Action In work.GetConsumingEnumerable()
-                                    job()
-                                Next
-                            End Sub)
-        t.SetApartmentState(ApartmentState.STA)
-        t.IsBackground = True
-        t.Start()
-        Return t
-    End Function
-
     Public Sub Run(ByVal body As Action, Optional ByVal seconds As Integer = 60)
+        dictionaryLoadedFlag = False
+        customDictionary = "dictionaryUS"
+        PWDNumberedFlag = False
+        PWDReOrderFlag = False
         Dim failure As Exception = Nothing
-        Dim done As New ManualResetEventSlim()
-        work.Add(Sub()
-                     Try
-                         body()
-                     Catch ex As Exception
-                         failure = ex
-                     Finally
-                         done.Set()
-                     End Try
-                 End Sub)
-        If Not done.Wait(TimeSpan.FromSeconds(seconds)) Then Throw New TimeoutException("The form thread did not finish.")
+        Dim program As New Thread(Sub()
+                                      Try
+                                          body()
+                                      Catch ex As Exception
+                                          failure = ex
+                                      Finally
+                                          ' The program's dialogs close with it: disposed here, not left to the finalizer.
+                                          Global.QikPass.My.MyProject.Forms.Options = Nothing
+                                          Global.QikPass.My.MyProject.Forms.mainOptions = Nothing
+                                          Global.QikPass.My.MyProject.Forms.registerFrm = Nothing
+                                      End Try
+                                  End Sub)
+        program.SetApartmentState(ApartmentState.STA)
+        program.IsBackground = True
+        program.Start()
+        If Not program.Join(TimeSpan.FromSeconds(seconds)) Then
+            program.Abort()
+            Throw New TimeoutException("The test did not finish.")
+        End If
         If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
