@@ -58,8 +58,9 @@ Partial Friend Class registerFrm
 
         Dim lngReturn As Integer
         ' Opens the purchase page through the shell.
+        ' "" reads as no parameters and the current folder; Mono fails on vbNullString there.
         ShellExecute(Me.Handle.ToInt32, "open", "http://www.vendor.example/QikPass/index.htm", _
-                                                             vbNullString, vbNullString, lngReturn)
+                                                             "", "", lngReturn)
 
     End Sub
 End Class

@@ -11,11 +11,17 @@ Imports QikPass.modCommon
 ''' shared settings that the generator reads at their starting values.
 ''' </summary>
 Module Ui
+    ''' <summary>
+    ''' What a dialog's action threw: the dialog is closed and the test fails with it.
+    ''' </summary>
+    Private dialogFailure As Exception
+
     Public Sub Run(ByVal body As Action, Optional ByVal seconds As Integer = 60)
         dictionaryLoadedFlag = False
         customDictionary = "dictionaryUS"
         PWDNumberedFlag = False
         PWDReOrderFlag = False
+        dialogFailure = Nothing
         Dim failure As Exception = Nothing
         Dim program As New Thread(Sub()
                                       Try
@@ -36,6 +42,7 @@ Module Ui
             program.Abort()
             Throw New TimeoutException("The test did not finish.")
         End If
+        If dialogFailure IsNot Nothing Then failure = dialogFailure
         If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
@@ -66,7 +73,12 @@ Module Ui
                                   Dim shown As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso wanted(f))
                                   If shown Is Nothing Then Return
                                   poll.Dispose()
-                                  act(shown)
+                                  Try
+                                      act(shown)
+                                  Catch ex As Exception
+                                      dialogFailure = ex
+                                      shown.Close()
+                                  End Try
                               End Sub
         poll.Start()
     End Sub
