@@ -30,6 +30,9 @@ Public Class Cipher
             Return ""
         Catch ex As CryptographicException
             Return ""
+        Catch ex As ArgumentException
+            ' Mono's decryptor throws this for bytes that are not whole blocks.
+            Return ""
         End Try
     End Function
 End Class

@@ -47,6 +47,7 @@ Public Class MacroFormTests
     <Theory>
     <InlineData("not a licence id")>
     <InlineData("")>
+    <InlineData("1234")>
     Public Sub RegistrationRejectsAnIdThatIsNotTheUsers(ByVal licenceId As String)
         Ui.Run(Sub()
                    Using main As New MacroForm()
