@@ -139,8 +139,13 @@ Public Class PWDGenerate
             Dim buffer As Byte() = New Byte(CInt(msgLength - 1)) {}
 
             ms.Position = 0
+            Dim offset, count As Integer
             Using zip As New GZipStream(ms, CompressionMode.Decompress)
-                zip.Read(buffer, 0, buffer.Length)
+                ' Read may return fewer bytes than asked, so it repeats until the data ends.
+                Do
+                    count = zip.Read(buffer, offset, buffer.Length - offset)
+                    offset += count
+                Loop While count > 0
             End Using
 
             Return System.Text.Encoding.UTF8.GetString(buffer)

@@ -30,12 +30,11 @@ Public Class mainOptions
         End If
     End Sub
     ''' <summary>
-    ''' Unlike the other two toggles, this reads breakHotKey rather than the label, so it relies on
-    ''' the variable matching the label shown.
+    ''' Like the other two toggles, this reads the label, so it flips what is shown after Reset too.
     ''' </summary>
     Private Sub btnBreakHotKey_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBreakHotKey.Click
         ' Switch between Shift-Esc and Esc
-        If breakHotKey = "Shift-Escape" Then
+        If lblBreakHotKey.Text = "Shift-Esc" Then
             lblBreakHotKey.Text = "Esc"
             breakHotKey = "Escape"
         Else
@@ -107,7 +106,7 @@ Public Class mainOptions
                 Exit Sub
             Else
                 delayTime = CInt(delayTimeInit.Text)
-                ' The cap applies only on Enter; "35" becomes "20".
+                ' Enter applies the cap at once; "35" becomes "20".
                 If delayTime > 20 Then
                     delayTimeInit.Text = "20"
                 End If
@@ -164,7 +163,9 @@ Public Class mainOptions
         Else
             breakHotKey = "Shift-Escape"
         End If
-        ' Update delayTime
+        ' Update delayTime; an empty box gives 0, and the caps that Enter applies hold here too
+        delayTimeInit.Text = Math.Min(Val(delayTimeInit.Text), 20)
+        delayTimeTB.Text = Math.Min(Val(delayTimeTB.Text), 100)
         initDelayTime = CInt(delayTimeInit.Text)
         charDelayTime = CInt(delayTimeTB.Text)
         ' Update cboLockWaitTime.SelectedItem

@@ -68,7 +68,7 @@ Public Class MainOptionsTests
     End Sub
 
     <Fact>
-    Public Sub DelayBoxesTakeDigitsAndCapOnEnter()
+    Public Sub DelayBoxesTakeDigitsCapOnEnterAndSaveEmptyAsZero()
         Ui.Run(Sub()
                    Using main As New MacroForm()
                        main.Show()
@@ -89,6 +89,11 @@ Public Class MainOptionsTests
                                              Assert.Equal("100", dialog.delayTimeTB.Text)
                                              dialog.Close()
                                          End Sub)
+                       WithOptions(main, Sub(dialog)
+                                             dialog.delayTimeInit.Text = ""
+                                             dialog.btnOK.PerformClick()
+                                         End Sub)
+                       Assert.Equal(0, initDelayTime)
                    End Using
                End Sub)
     End Sub
