@@ -11,10 +11,10 @@ Public Class MacroEvent
 	''' </summary>
 	Public TimeSinceLastEvent As Integer
 
-	Public Sub New(ByVal macroEventType_Renamed As MacroEventType, ByVal eventArgs_Renamed As EventArgs, ByVal timeSinceLastEvent_Renamed As Integer)
-		MacroEventType = macroEventType_Renamed
-		EventArgs = eventArgs_Renamed
-		TimeSinceLastEvent = timeSinceLastEvent_Renamed
+	Public Sub New(ByVal macroEventType As MacroEventType, ByVal eventArgs As EventArgs, ByVal timeSinceLastEvent As Integer)
+		Me.MacroEventType = macroEventType
+		Me.EventArgs = eventArgs
+		Me.TimeSinceLastEvent = timeSinceLastEvent
 	End Sub
 End Class
 End Namespace
