@@ -98,16 +98,10 @@ Public Class PasswordMaker
     Public Function LoadWordList() As List(Of String)
         'proto type to get words from pwdDictionary and put in a list
         Dim strWord_Line As String = ""
-        Dim intWordLen As Integer
         Dim lngLocation_CRLF As Long
         Dim lngLocation_Pointer As Long
-        Dim lngLine_Count As Long
-        Dim lngRecord_Count As Long
-        intWordLen = 0
         lngLocation_CRLF = 0
         lngLocation_Pointer = 0
-        lngLine_Count = 0
-        lngRecord_Count = 0
         Dim wordList As New System.Collections.Generic.List(Of String)
         lngLocation_CRLF = 1
         Do Until lngLocation_CRLF = 0
@@ -116,14 +110,11 @@ Public Class PasswordMaker
             If lngLocation_CRLF = 0 Then
                 Exit Do
             End If
-            lngLine_Count = lngLine_Count + 1
             ' The start is two past the previous CRLF to skip both its characters, and the length
             ' stops before the next CRLF.
             strWord_Line = Mid(PWDGenerate.pwdDictionary, CInt(lngLocation_Pointer + 2), CInt(lngLocation_CRLF - lngLocation_Pointer - 2)) 'length of record
-            intWordLen = Len(strWord_Line)
             wordList.Add(strWord_Line)
         Loop
-        lngRecord_Count = lngLine_Count
         Return wordList
     End Function
     Private Function GetWord(ByVal WordList As List(Of String)) As String
@@ -142,55 +133,49 @@ Public Class PasswordMaker
     ''' </summary>
     Private Function OrderWords(ByVal Word1 As String, ByVal Word2 As String, ByVal rndNumber As Integer) As String
         'method just takes two words, glues them together and reorders them
-        Dim s1 As String = ""
-        Dim s2 As String
-        Dim s3 As String
-        Dim s5 As String = ""
-        Dim i1 As Integer
-        Dim i2 As Integer
-        Dim i3 As Integer
+        Dim numberText As String = ""
+        Dim firstPart As String
+        Dim secondPart As String
+        Dim splicedWord As String = ""
+        Dim splicedLength As Integer
         Dim rndInt As Integer
         Dim rndInt2 As Integer
-        s2 = ""
-        s3 = ""
-        i1 = 0
-        i2 = 0
-        i3 = 0
+        firstPart = ""
+        secondPart = ""
+        splicedLength = 0
         'splice words together if it is just letters in a word return the words
-        s5 = Word1 + Word2 'just two words side by side
+        splicedWord = Word1 + Word2 'just two words side by side
         If Not PWDNumberedFlag Then
             If PWDReOrderFlag Then
-                s5 = ReOrderWords(s5)
+                splicedWord = ReOrderWords(splicedWord)
             End If
-            Return s5
+            Return splicedWord
         Else
             'loop though the characters in the word and place a number in the word between
             'the first and last character
-            i1 = Len(Word1)
-            i2 = Len(Word2)
-            i3 = Len(s5)
+            splicedLength = Len(splicedWord)
             'so it becomes star7tship between 2 positions 5 - 6
-            rndInt = SecureNext(1, i3) 'random position between first letter and last letter
-            s2 = Mid(s5, 1, rndInt) 'first half of word
-            s3 = Mid(s5, rndInt + 1, Len(s5) - rndInt)
+            rndInt = SecureNext(1, splicedLength) 'random position between first letter and last letter
+            firstPart = Mid(splicedWord, 1, rndInt) 'first half of word
+            secondPart = Mid(splicedWord, rndInt + 1, Len(splicedWord) - rndInt)
             If Len(Convert.ToString(rndNumber)) = 1 Then
-                s1 = "0" & rndNumber
+                numberText = "0" & rndNumber
             Else
-                s1 = rndNumber
+                numberText = rndNumber
             End If
             'now start of spliced word + spliced number + end of spliced word
-            s5 = s2 & Mid(s1, 1, 1) & s3
-            'change the length of word s5
-            i3 = Len(s5)
-            'go through process again to insert next number in new length s5
-            rndInt2 = SecureNext(1, i3)
-            s2 = Mid(s5, 1, rndInt2)
-            s3 = Mid(s5, rndInt2 + 1, Len(s5) - rndInt2)
-            s5 = s2 & Mid(s1, 2, 1) & s3
+            splicedWord = firstPart & Mid(numberText, 1, 1) & secondPart
+            'change the length of the spliced word
+            splicedLength = Len(splicedWord)
+            'go through process again to insert next number in the new length of the spliced word
+            rndInt2 = SecureNext(1, splicedLength)
+            firstPart = Mid(splicedWord, 1, rndInt2)
+            secondPart = Mid(splicedWord, rndInt2 + 1, Len(splicedWord) - rndInt2)
+            splicedWord = firstPart & Mid(numberText, 2, 1) & secondPart
             If PWDReOrderFlag Then
-                s5 = ReOrderWords(s5)
+                splicedWord = ReOrderWords(splicedWord)
             End If
-            Return s5
+            Return splicedWord
         End If
     End Function
     ''' <summary>
@@ -220,19 +205,7 @@ Public Class PasswordMaker
     Public Function makeWordList(ByVal WordList As List(Of String), ByVal inLength As Integer) As List(Of String)
         'method applys lengths to word list, gets words of a particular length and puts them in to another list
 
-        Dim strWord_Line As String
-        Dim intWordLen As Integer
-        Dim lngLocation_Pointer As Long
-        Dim lngLocation_Previous As Long
-        Dim lngLine_Count As Long
-        Dim lngRecord_Count As Long
         Dim _wordList As New System.Collections.Generic.List(Of String)
-        strWord_Line = ""
-        intWordLen = 0
-        lngLocation_Previous = 0
-        lngLocation_Pointer = 0
-        lngLine_Count = 0
-        lngRecord_Count = 0
         For Each word In WordList
             If Len(word) = inLength Then
                 _wordList.Add(word)
