@@ -39,7 +39,7 @@ Public Class PWDGenerate
 #Region "Dictionary Input Section"
     Private Function LoadFileWord(ByVal Filename As String) As List(Of String)
         'Declare variables
-        Dim string1 As String
+        Dim delimiter As String
         Dim pas, strPosition, strPositionSpace, PWDPosition As Integer
         Dim fieldsText() As String
         Dim dictPath As String = ""
@@ -53,10 +53,10 @@ Public Class PWDGenerate
         Dim words As New System.Collections.Generic.List(Of String)
         'Check file exists
         If My.Computer.FileSystem.FileExists(Filename) Then
-            string1 = ","
+            delimiter = ","
             'reading each line, putting each delimited word in csv in the list
             Using MyReader As New Microsoft.VisualBasic.FileIO.TextFieldParser(Filename)
-                MyReader.SetDelimiters(string1)
+                MyReader.SetDelimiters(delimiter)
                 While MyReader.EndOfData = False
                     fieldsText = MyReader.ReadFields()
                     For Each currentField As String In fieldsText
@@ -154,7 +154,7 @@ Public Class PWDGenerate
 
 #End Region
 #Region "Load Form"
-    Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub PWDGenerate_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Lengths are added only on the first load, so reopening the form does not list them
         ' twice.
         If Not dictionaryLoadedFlag Then ' want to load dictionary into memory once only for duration of calling host window
@@ -176,7 +176,7 @@ Public Class PWDGenerate
         Dim compressedDictionary As String = ""
         Dim clearDictionary As String = ""
         Dim pwdGen As PasswordMaker
-        strStartupPath = Application.StartupPath.ToString
+        strStartupPath = Application.StartupPath
         ' The word file sits beside the executable, named after the chosen dictionary with a .tzt
         ' extension, such as dictionaryUS.tzt.
         path = strStartupPath & "\" & customDictionary & ".tzt"

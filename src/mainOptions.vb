@@ -80,7 +80,7 @@ Public Class mainOptions
     Private Sub chkRun_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkRun.Click
         ' Run at system startup
         If chkRun.Checked = True Then
-            rkApp.SetValue("QikPass", Application.ExecutablePath.ToString)
+            rkApp.SetValue("QikPass", Application.ExecutablePath)
         Else
             rkApp.DeleteValue("QikPass", False)
         End If
@@ -191,7 +191,7 @@ Public Class mainOptions
     ''' directly. Hotkey variables are not touched; btnOK rebuilds them from the labels.
     ''' </summary>
     Private Sub btnReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReset.Click
-        rkApp.SetValue("QikPass", Application.ExecutablePath.ToString)
+        rkApp.SetValue("QikPass", Application.ExecutablePath)
         lblStartHotKey.Text = "R-Ctrl"
         lblStopHotKey.Text = "Ctrl-."
         lblBreakHotKey.Text = "Esc"
