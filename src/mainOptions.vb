@@ -101,7 +101,7 @@ Public Class mainOptions
                 e.KeyChar = "" ' Cancel the key
             End If
         End If
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = vbCr Then
             If delayTimeInit.Text = "" Then
                 Exit Sub
             Else
@@ -127,7 +127,7 @@ Public Class mainOptions
                 e.KeyChar = ""
             End If
         End If
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = vbCr Then
             If delayTimeTB.Text = "" Then
                 Exit Sub
             Else
